@@ -215,6 +215,22 @@ Public Class Form1
         End If
 
     End Sub
+    ''' <summary>
+    ''' Saves the width by height part of the photo at path whose top-left corner is (x, y) in the
+    ''' pixels shown at the slider's zoom: JPEG when fileName ends in .jpg, else PNG.
+    ''' </summary>
+    Public Sub ImageS(ByVal path As String, ByVal x As Integer, ByVal y As Integer, ByVal width As Integer, ByVal height As Integer, ByVal fileName As String)
+        Dim m As Single = TrackBar1.Value / 10
+        Using src As Image = Image.FromFile(path), part As New Bitmap(width, height), gp As Graphics = Graphics.FromImage(part)
+            ' Drawing the zoomed photo at (-x, -y) puts the shown pixel (x, y) at the corner.
+            gp.DrawImage(src, -x, -y, src.Width * m, src.Height * m)
+            If fileName.ToLower().EndsWith(".jpg") Then
+                part.Save(fileName, ImageFormat.Jpeg)
+            Else
+                part.Save(fileName, ImageFormat.Png)
+            End If
+        End Using
+    End Sub
     Private Sub CheckBox1_Click(sender As Object, e As EventArgs) Handles CheckBox1.Click
         UserControlBox2.Height = CInt(UserControlBox2.Width * 1.316)
         ListBox1.SelectedIndex = 0

@@ -1,0 +1,3 @@
+Public Class CustomControl1
+    Inherits Control
+End Class
