@@ -202,12 +202,13 @@ Public Class Form1
             End If
             width = UserControlBox2.Width
             height = UserControlBox2.Height
-            ' ImageS gets the path from TextBox1, not img.
-            ImageS(TextBox1.Text, posX, posY, width, height, sfd.FileName)
+            ' ImageS crops the picture as shown, whether loaded, dropped, pasted or zoomed.
+            ImageS(PictureBox1.Image, posX, posY, width, height, sfd.FileName)
             MsgBox(sfd.FileName + "で保存しました。", , "保存")
             ' After saving, the photo and path are cleared and the frame is moved back for the
             ' next photo.
             PictureBox1.ImageLocation = ""
+            PictureBox1.Image = Nothing
             TextBox1.Text = ""
             Button3.Focus()
             UserControlBox2.Left = 171
@@ -216,14 +217,13 @@ Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' Saves the width by height part of the photo at path whose top-left corner is (x, y) in the
-    ''' pixels shown at the slider's zoom: JPEG when fileName ends in .jpg, else PNG.
+    ''' Saves the width by height part of photo, the picture as shown, whose top-left corner is
+    ''' (x, y): JPEG when fileName ends in .jpg, else PNG.
     ''' </summary>
-    Public Sub ImageS(ByVal path As String, ByVal x As Integer, ByVal y As Integer, ByVal width As Integer, ByVal height As Integer, ByVal fileName As String)
-        Dim m As Single = TrackBar1.Value / 10
-        Using src As Image = Image.FromFile(path), part As New Bitmap(width, height), gp As Graphics = Graphics.FromImage(part)
-            ' Drawing the zoomed photo at (-x, -y) puts the shown pixel (x, y) at the corner.
-            gp.DrawImage(src, -x, -y, src.Width * m, src.Height * m)
+    Public Sub ImageS(ByVal photo As Image, ByVal x As Integer, ByVal y As Integer, ByVal width As Integer, ByVal height As Integer, ByVal fileName As String)
+        Using part As New Bitmap(width, height), gp As Graphics = Graphics.FromImage(part)
+            ' Drawing the photo at (-x, -y) puts its pixel (x, y) at the corner.
+            gp.DrawImage(photo, -x, -y, photo.Width, photo.Height)
             If fileName.ToLower().EndsWith(".jpg") Then
                 part.Save(fileName, ImageFormat.Jpeg)
             Else
@@ -356,7 +356,12 @@ Public Class Form1
                     IsImage = True
                     ' The preview follows the cursor through Form1_DragOver until the drop hides
                     ' it.
+                    Dim shown As Image = pct_DD.Image
                     pct_DD.Image = Image.FromFile(Label_FileName.Text)
+                    ' The preview loaded on an earlier enter is let go, with its file.
+                    If shown IsNot Nothing Then
+                        shown.Dispose()
+                    End If
                     pct_DD.Visible = True
                     Exit Sub
                 End If

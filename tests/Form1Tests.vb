@@ -218,24 +218,27 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ImageSSavesWhatTheFrameHoldsAtTheZoom()
+    Public Sub ImageSSavesWhatTheFrameHoldsOfThePictureShown()
         Dim path = Photo(80, 60)
-        Dim atOne = TempName(".png")
-        form.ImageS(path, 30, 20, 20, 20, atOne)
-        Using saved As New Bitmap(atOne)
+        Dim picture = Find(Of PictureBox)("PictureBox1")
+        Drop(path)
+        form.TrackBar1.Value = 5
+        Dim atHalf = TempName(".png")
+        form.ImageS(picture.Image, 10, 5, 20, 20, atHalf)
+        Using saved As New Bitmap(atHalf)
             Assert.Equal(New Size(20, 20), saved.Size)
             Assert.Equal(ImageFormat.Png.Guid, saved.RawFormat.Guid)
             AssertQuarters(saved, 5, 5, 15, 15)
         End Using
-        form.TrackBar1.Value = 20
-        Dim atTwo = TempName(".png")
-        form.ImageS(path, 60, 40, 40, 40, atTwo)
-        Using saved As New Bitmap(atTwo)
-            Assert.Equal(New Size(40, 40), saved.Size)
-            AssertQuarters(saved, 10, 10, 30, 30)
+        ' A photo dropped after zooming is shown at its own size until the slider moves again.
+        Drop(path)
+        Dim atOne = TempName(".png")
+        form.ImageS(picture.Image, 30, 20, 20, 20, atOne)
+        Using saved As New Bitmap(atOne)
+            AssertQuarters(saved, 5, 5, 15, 15)
         End Using
         Dim jpeg = TempName(".jpg")
-        form.ImageS(path, 0, 0, 16, 16, jpeg)
+        form.ImageS(picture.Image, 0, 0, 16, 16, jpeg)
         Using saved As New Bitmap(jpeg)
             Assert.Equal(ImageFormat.Jpeg.Guid, saved.RawFormat.Guid)
         End Using
