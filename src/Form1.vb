@@ -422,12 +422,12 @@ Public Class Form1
         End If
     End Function
     Private Function fnc_IsText(ByVal fileName As String) As Boolean
-        Dim ImageExt() As String = {".txt", ".csv", ".htm", ".html"}
+        Dim TextExt() As String = {".txt", ".csv", ".htm", ".html"}
         ' Matching ignores case, and a name without an extension matches none of the entries.
         Dim sExt As String = Path.GetExtension(fileName)
 
-        For i As Integer = 0 To ImageExt.Length - 1
-            If sExt.ToLower() = ImageExt(i) Then
+        For i As Integer = 0 To TextExt.Length - 1
+            If sExt.ToLower() = TextExt(i) Then
                 Return True
             End If
         Next
