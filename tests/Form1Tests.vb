@@ -5,7 +5,7 @@ Imports System.Reflection
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The jobs of Form1, run through the form as the program joins it: controls found by name, buttons
+''' What Form1 does, run through the form itself: controls found by name, buttons
 ''' clicked, and the protected On... methods raised where no public call reaches a handler.
 ''' </summary>
 Public Class Form1Tests
